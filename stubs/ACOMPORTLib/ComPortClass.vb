@@ -48,12 +48,11 @@ Public Class ComPortClass
     ' Returns what came in since the last call, or "". ReadExisting blocks under Mono when nothing
     ' is waiting, so it is only called when BytesToRead says there is something.
     Public Function ReadString() As String
+        ReadString = ""
         Try
-            ReadString = ""
             If m_Port.BytesToRead > 0 Then ReadString = m_Port.ReadExisting()
             LastError = 0
         Catch
-            ReadString = ""
             LastError = 1
         End Try
     End Function
