@@ -34,10 +34,8 @@ Public Class Form1
     End Sub
 
     Private Sub BTN_OPEN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_OPEN.Click
-        ' Port 1 at 9600 baud is set here whatever the lists show, since their selections are not
-        ' read.
-        m_ComPort.PortID = 1
-        m_ComPort.BaudRate = 9600
+        m_ComPort.PortID = Val(LST_PORT.Text)
+        m_ComPort.BaudRate = Val(LST_BAUDRATE.Text)
 
         m_ComPort.Open()
         TXT_RESULT.Text = m_ComPort.LastError.ToString()
@@ -79,7 +77,7 @@ Public Class Form1
         LST_BAUDRATE.Items.Add("14400")
         LST_BAUDRATE.Items.Add("28800")
         LST_BAUDRATE.Items.Add("57600")
-        ' Index 3 selects "9600", which matches the rate BTN_OPEN_Click sets.
+        ' Index 3 selects "9600".
         LST_BAUDRATE.SelectedIndex = 3
 
         LST_HWFLOWCONTROL.Items.Add("On")

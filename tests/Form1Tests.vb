@@ -86,6 +86,25 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub OpenUsesThePortAndBaudRatePickedInTheLists()
+        Dim device As String = Environment.GetEnvironmentVariable("COM1")
+        Environment.SetEnvironmentVariable("COM1", "/nonexistent/device")
+        Environment.SetEnvironmentVariable("COM2", device)
+        CType(Find("LST_PORT"), ComboBox).SelectedIndex = 1
+        CType(Find("LST_BAUDRATE"), ComboBox).SelectedIndex = 6
+        Try
+            Click("BTN_OPEN")
+        Finally
+            Environment.SetEnvironmentVariable("COM1", device)
+            Environment.SetEnvironmentVariable("COM2", Nothing)
+        End Try
+        Assert.Equal("0", Result())
+        Dim stty = Process.Start(New ProcessStartInfo("stty", "-F " & device & " speed") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Assert.Equal("57600", stty.StandardOutput.ReadToEnd().Trim())
+        Click("BTN_CLOSE")
+    End Sub
+
+    <Fact>
     Public Sub SendListsWhatComesBackOneRowEach()
         Click("BTN_OPEN")
         Ticks()
