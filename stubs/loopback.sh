@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Stand-in for a serial device: runs the command it is given with COM1 pointed at a loopback
 # pseudo-terminal (socat with cat behind it, so what is written comes back) and with
-# modemlines.so preloaded, which answers the modem-control calls that a pty lacks.
+# modemlines.so preloaded, which answers the modem-control and UART calls that a pty lacks.
 set -eu
 here=$(cd "$(dirname "$0")" && pwd)
 [ "$here/modemlines.so" -nt "$here/modemlines.c" ] || gcc -shared -fPIC -o "$here/modemlines.so" "$here/modemlines.c" -ldl
